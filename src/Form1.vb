@@ -1743,7 +1743,7 @@ Partial Public Class Form1
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Program Files\PC_Antispyware2010\pthreadVC2.dll") Then
-          Me.ListBox1.Items.Add("Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\PC_Antispyware2010.cfg")
+          Me.ListBox1.Items.Add("Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\pthreadVC2.dll")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Program Files\PC_Antispyware2010\wscui.cpl") Then
@@ -1759,7 +1759,7 @@ Partial Public Class Form1
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Program Files\PC_Antispyware2010\Microsoft.VC80.CRT\msvcm80.dll") Then
-          Me.ListBox1.Items.Add("Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\Microsoft.VC80.CRT\Microsoft.VC80.CRT.manifest")
+          Me.ListBox1.Items.Add("Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\Microsoft.VC80.CRT\msvcm80.dll")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\LocalService\Start Menu\Programs\PC_Antispyware2010\PC_Antispyware2010.lnk") Then

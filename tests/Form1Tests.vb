@@ -76,11 +76,11 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub VirusAndSpywareScanListsEachCheckThatFindsItsFileInCheckOrder()
-        Plant("C:\WINDOWS\srpira1250675331.exe", "C:\WINDOWS\system32\winupdate86.exe", "C:\WINDOWS\svcr.exe")
+        Plant("C:\WINDOWS\srpira1250675331.exe", "C:\WINDOWS\system32\winupdate86.exe", "C:\WINDOWS\svcr.exe", "C:\Program Files\PC_Antispyware2010\pthreadVC2.dll")
 
         Dim boxes As List(Of String) = Click("Button1")
 
-        Assert.Equal({"Trojan", "Rogue Software (HomeAntiVirus2010)", "Virus", "Spyware - C:\WINDOWS\srpira1250675331.exe"}, Items())
+        Assert.Equal({"Trojan", "Rogue Software (HomeAntiVirus2010)", "Virus", "Spyware - C:\WINDOWS\srpira1250675331.exe", "Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\pthreadVC2.dll"}, Items())
         Assert.Equal(100, Bar())
         Assert.Single(boxes)
         Assert.DoesNotContain("Error!", boxes(0))

@@ -9,68 +9,68 @@ Partial Public Class Form1
     ''' hit.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' The account name is the literal "user", used both as the profile folder and as the
-        ' cookie file prefix, so a profile with any other name is never matched. The drive is
+        ' The account name is Environment.UserName, used both as the profile folder and as the
+        ' cookie file prefix, so a profile folder named otherwise is never matched. The drive is
         ' always C:. FileExists returns False instead of throwing when a folder is missing or
         ' cannot be read, so one absent profile does not stop the scan.
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@stats.paypal[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@stats.paypal[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@stats.paypal[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@stats.paypal[2].txt")
         End If
         ' Cookie files are named account@domain[n].txt, and each index n is a separate file. Only
         ' the index written in the check is found, so a check for [1] never reports a [2] file of
         ' the same domain.
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ads.widgetbucks[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ads.widgetbucks[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ads.widgetbucks[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ads.widgetbucks[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@stat.dealtime[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@stat.dealtime[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@stat.dealtime[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@stat.dealtime[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@base.liveperson[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@base.liveperson[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@base.liveperson[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@base.liveperson[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@media6degrees[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@media6degrees[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@media6degrees[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@media6degrees[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ads.networldmedia[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ads.networldmedia[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ads.networldmedia[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ads.networldmedia[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@adserver.adtechus[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@adserver.adtechus[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@adserver.adtechus[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@adserver.adtechus[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@bluestreak[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@bluestreak[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@bluestreak[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@bluestreak[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@fastclick[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@fastclick[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@fastclick[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@fastclick[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@imrworldwide[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@imrworldwide[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@imrworldwide[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@imrworldwide[2].txt")
         End If
         ' The same msnportal.112.2o7[1] name is checked again under the Documents and Settings
         ' layout further down. A copy in each place gives two separate rows.
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@msnportal.112.2o7[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@msnportal.112.2o7[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@msnportal.112.2o7[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@msnportal.112.2o7[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@questionmarket[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@questionmarket[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@questionmarket[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@questionmarket[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@server.iad.liveperson[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@server.iad.liveperson[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@server.iad.liveperson[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@server.iad.liveperson[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@paypal.112.2o7[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@paypal.112.2o7[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@paypal.112.2o7[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@paypal.112.2o7[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@serving-sys[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@serving-sys[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@serving-sys[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@serving-sys[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@thefind[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@thefind[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@thefind[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@thefind[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@yieldmanager[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@yieldmanager[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@yieldmanager[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@yieldmanager[1].txt")
         End If
         ' These paths point into the systemprofile folder under System32\config, not a user
-        ' profile. The prefixes "system", "user" and "Administrator" are tried as separate literal
+        ' profile. The prefixes "system", the account's and "Administrator" are tried as separate
         ' file names. Reading this folder can require elevated rights, and without them FileExists
         ' returns False and nothing is listed.
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "system" + "@atdmt[1].txt") Then
@@ -79,95 +79,95 @@ Partial Public Class Form1
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "system" + "@msnaccountservices.112.2o7[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "system" + "@msnaccountservices.112.2o7[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@atdmt[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@atdmt[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@atdmt[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@atdmt[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@atdmt[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@atdmt[1].txt")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@msnaccountservices.112.2o7[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@msnaccountservices.112.2o7[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@msnaccountservices.112.2o7[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@msnaccountservices.112.2o7[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@msnaccountservices.112.2o7[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@msnaccountservices.112.2o7[1].txt")
         End If
 
 
-        ' This domain is checked with both the [1] and [2] indices and with both the "user" and
-        ' "Administrator" prefixes. Each combination is its own file and can add its own row.
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ad.yieldmanager[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ad.yieldmanager[2].txt")
+        ' This domain is checked with both the [1] and [2] indices and with both the account's and
+        ' the "Administrator" prefixes. Each combination is its own file and can add its own row.
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ad.yieldmanager[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ad.yieldmanager[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@doubleclick[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@doubleclick[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@doubleclick[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@doubleclick[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@doubleclick[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@doubleclick[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@doubleclick[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@doubleclick[1].txt")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ad.yieldmanager[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@ad.yieldmanager[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ad.yieldmanager[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@ad.yieldmanager[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Users\" + "user" + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Users\" + Environment.UserName + "\AppData\Roaming\Microsoft\Windows\Cookies\" + "Administrator" + "@ad.yieldmanager[1].txt")
         End If
 
         ' From here the paths use the Documents and Settings layout, where cookies sit directly in
-        ' the profile's Cookies folder. "user" and "Administrator" each serve as both the folder
-        ' and the prefix, so the two checks of a pair never test the same file.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@questionmarket[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@questionmarket[1].txt")
+        ' the profile's Cookies folder. The account name and "Administrator" each serve as both
+        ' folder and prefix, so a pair tests one file twice only for an account named Administrator.
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@questionmarket[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@questionmarket[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@questionmarket[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@questionmarket[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@kontera[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@kontera[1].txt")
         End If
 
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@serving-sys[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@serving-sys[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@serving-sys[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@serving-sys[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@serving-sys[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@serving-sys[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@collective-media[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@collective-media[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@collective-media[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@collective-media[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@collective-media[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@collective-media[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@mediaplex[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@mediaplex[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@mediaplex[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@mediaplex[1].txt")
         End If
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@mediaplex[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@mediaplex[1].txt")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@ads.pointroll[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@ads.pointroll[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@ads.pointroll[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@ads.pointroll[1].txt")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@ads.pointroll[1].txt") Then
             ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@ads.pointroll[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@bs.serving-sys[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@bs.serving-sys[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@bs.serving-sys[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@bs.serving-sys[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@pointroll[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@pointroll[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@pointroll[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@pointroll[2].txt")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@apmebf[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@apmebf[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@apmebf[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@apmebf[1].txt")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "Administrator" + "\Cookies\" + "Administrator" + "@bs.serving-sys[1].txt") Then
@@ -187,7 +187,7 @@ Partial Public Class Form1
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "system" + "@2o7[1].txt") Then
             ListBox1.Items.Add("Adware")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + "user" + "@2o7[1].txt") Then
+        If My.Computer.FileSystem.FileExists("C:\Windows\System32\config\systemprofile\AppData\Roaming\Microsoft\Windows\Cookies\" + Environment.UserName + "@2o7[1].txt") Then
             ListBox1.Items.Add("Adware")
         End If
         ' Toolbar files are looked up only under C:\Program Files\MyWebSearch\bar\1.bin, using
@@ -332,7 +332,7 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\1.bin") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\1.bin") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -340,7 +340,7 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Avatar") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Avatar") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -397,7 +397,7 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Cache") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Cache") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -413,14 +413,14 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Game") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Game") Then
             ListBox1.Items.Add("Adware")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\History\" + "search3") Then
             ListBox1.Items.Add("Adware")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\History") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\History") Then
             ListBox1.Items.Add("Adware")
         End If
         If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\icons\" + "CM.ICO") Then
@@ -446,7 +446,7 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\icons") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\icons") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -510,7 +510,7 @@ Partial Public Class Form1
         End If
 
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Message\COMMON") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Message\COMMON") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -519,7 +519,7 @@ Partial Public Class Form1
         End If
 
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Message") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Message") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -567,7 +567,7 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Notifier") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Notifier") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -587,15 +587,15 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar\Settings") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar\Settings") Then
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch\bar") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch\bar") Then
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\MyWebSearch") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\MyWebSearch") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -605,11 +605,11 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\FunWebProducts\ScreenSaver\Images") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\FunWebProducts\ScreenSaver\Images") Then
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\FunWebProducts\ScreenSaver") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\FunWebProducts\ScreenSaver") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -637,15 +637,15 @@ Partial Public Class Form1
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\FunWebProducts\Shared\Cache") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\FunWebProducts\Shared\Cache") Then
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\FunWebProducts\Shared") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\FunWebProducts\Shared") Then
             ListBox1.Items.Add("Adware")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Program Files\FunWebProducts") Then
+        If My.Computer.FileSystem.DirectoryExists("C:\Program Files\FunWebProducts") Then
             ListBox1.Items.Add("Adware")
         End If
 
@@ -671,26 +671,26 @@ Partial Public Class Form1
         End If
         ' These Documents and Settings checks add the [2] and [3] indices for domains whose [1]
         ' file is checked above. Each index is a separate file and is reported separately.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[3].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[3].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[3].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[3].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@collective-media[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@collective-media[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@collective-media[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@collective-media[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@kontera[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@kontera[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@serving-sys[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@serving-sys[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@serving-sys[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@serving-sys[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@atdmt[2].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@atdmt[2].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@atdmt[2].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@atdmt[2].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@microsoftwga.112.2o7[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@microsoftwga.112.2o7[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@microsoftwga.112.2o7[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@microsoftwga.112.2o7[1].txt")
         End If
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@msnportal.112.2o7[1].txt") Then
-            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + "user" + "\Cookies\" + "user" + "@msnportal.112.2o7[1].txt")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@msnportal.112.2o7[1].txt") Then
+            ListBox1.Items.Add("Adware - " + "C:\Documents and Settings\" + Environment.UserName + "\Cookies\" + Environment.UserName + "@msnportal.112.2o7[1].txt")
         End If
 
         If My.Computer.FileSystem.FileExists("") Then

@@ -56,9 +56,9 @@ Partial Public Class Form1
       ' way.
       Using keys As RegistryKey = key.OpenSubKey(Me.Name)
 
-        ' Every path in this method is absolute and fixed. Nothing resolves the Windows, Program
-        ' Files or profile folders at run time, so an install on another drive or under another
-        ' account name is not matched. FileExists returns False when the file is missing, when the
+        ' Every path in this method is absolute, and only a profile path takes the account name at
+        ' run time. Nothing resolves the Windows or Program Files folders, so an install on another
+        ' drive is not matched. FileExists returns False when the file is missing, when the
         ' path names a directory, or when the file can't be read for lack of permission, so a
         ' False result does not prove absence.
         If My.Computer.FileSystem.FileExists("C:\Program Files\Growler Guncam\Patch.exe") Then
@@ -1403,8 +1403,8 @@ Partial Public Class Form1
 
         ' From here on most entries append " - " and a path to the category, while earlier entries
         ' hold the category alone. Code that reads the list text has to accept both forms.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\760.exe") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Local Settings\Temp\760.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\760.exe") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\760.exe")
         End If
 
         ' Second test of the reader_s.exe path, which gives a present file two entries.
@@ -1412,28 +1412,28 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan Agent - C:\Windows\System32\reader_s.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\user\AppData\Local\Temp\lsass.exe") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\user\AppData\Local\Temp\lsass.exe")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Local\Temp\lsass.exe") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\" + Environment.UserName + "\AppData\Local\Temp\lsass.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\user\AppData\Local\Temp\nsrbgxod.bak") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\user\AppData\Local\Temp\nsrbgxod.bak")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Local\Temp\nsrbgxod.bak") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\" + Environment.UserName + "\AppData\Local\Temp\nsrbgxod.bak")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\user\AppData\Local\Temp\services.exe") Then
-          Me.ListBox1.Items.Add("Password Thief - C:\Users\user\AppData\Local\Temp\services.exe")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Local\Temp\services.exe") Then
+          Me.ListBox1.Items.Add("Password Thief - C:\Users\" + Environment.UserName + "\AppData\Local\Temp\services.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\user\AppData\Local\Temp\winlogon.exe") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\user\AppData\Local\Temp\winlogon.exe")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Local\Temp\winlogon.exe") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Users\" + Environment.UserName + "\AppData\Local\Temp\winlogon.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\b.exe") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Local Settings\Temp\b.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\b.exe") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\b.exe")
         End If
 
         ' Unlike its neighbours, this entry carries the category only, without the path.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\a.exe") Then
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\a.exe") Then
           Me.ListBox1.Items.Add("Trojan Downloader")
         End If
 
@@ -1505,8 +1505,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan - C:\Windows\System32\mysidesearch_sidebar_uninstall.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\USERS\user\FAVORITES\OTHER\ONLINE SECURITY TEST.URL") Then
-          Me.ListBox1.Items.Add("Browser Hijacker - C:\USERS\user\FAVORITES\OTHER\ONLINE SECURITY TEST.URL")
+        If My.Computer.FileSystem.FileExists("C:\USERS\" + Environment.UserName + "\FAVORITES\OTHER\ONLINE SECURITY TEST.URL") Then
+          Me.ListBox1.Items.Add("Browser Hijacker - C:\USERS\" + Environment.UserName + "\FAVORITES\OTHER\ONLINE SECURITY TEST.URL")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\TEMP\VNQJIXGNTS.TMP") Then
@@ -1628,8 +1628,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Worm (KoobFace) - C:\WINDOWS\tgm2.dat")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\zpskon_1260084453.exe") Then
-          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\user\Local Settings\Temp\zpskon_1260084453.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zpskon_1260084453.exe") Then
+          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zpskon_1260084453.exe")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\mmsmark3.dat") Then
@@ -1660,12 +1660,12 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Root Agent - C:\WINDOWS\system32\winsts.sys")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\1488043378.exe") Then
-          Me.ListBox1.Items.Add("Password Thief - C:\Documents and Settings\user\Local Settings\Temp\1488043378.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\1488043378.exe") Then
+          Me.ListBox1.Items.Add("Password Thief - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\1488043378.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Start Menu\Programs\Startup\scandisk.lnk") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Start Menu\Programs\Startup\scandisk.lnk")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Start Menu\Programs\Startup\scandisk.lnk") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Start Menu\Programs\Startup\scandisk.lnk")
         End If
 
         ' The fourth certstore.dat test. This one appends the path to the category.
@@ -1683,42 +1683,42 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan Agent - C:\WINDOWS\system32\kbdatat4.dll")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\csrss.exe") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\user\Local Settings\Temp\csrss.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\csrss.exe") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\csrss.exe")
         End If
 
-        ' The same file name as the Administrator test near the top, but under a profile named
-        ' user. Each profile name needs its own line.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\jisfije9fjoiee.tmp") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Local Settings\Temp\jisfije9fjoiee.tmp")
+        ' The same file name as the Administrator test near the top, but under the current
+        ' account's profile. Each profile name needs its own line.
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\jisfije9fjoiee.tmp") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\jisfije9fjoiee.tmp")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\pskfo83wijf89uwuhal8.tmp") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\user\Local Settings\Temp\pskfo83wijf89uwuhal8.tmp")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\pskfo83wijf89uwuhal8.tmp") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\pskfo83wijf89uwuhal8.tmp")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\system32\restorer64_a.exe") Then
           Me.ListBox1.Items.Add("Virus - C:\WINDOWS\system32\restorer64_a.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\BN10.tmp") Then
-          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\user\Local Settings\Temp\BN10.tmp")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\BN10.tmp") Then
+          Me.ListBox1.Items.Add("Trojan Agent - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\BN10.tmp")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\zazodin_1250675363.exe") Then
-          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\user\Local Settings\Temp\zazodin_1250675363.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zazodin_1250675363.exe") Then
+          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zazodin_1250675363.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\zazodin_1250693792.exe") Then
-          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\user\Local Settings\Temp\zazodin_1250693792.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zazodin_1250693792.exe") Then
+          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\zazodin_1250693792.exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temporary Internet Files\Content.IE5\E9ZFQ3ZZ\be.16[1].exe") Then
-          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\user\Local Settings\Temporary Internet Files\Content.IE5\E9ZFQ3ZZ\be.16[1].exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temporary Internet Files\Content.IE5\E9ZFQ3ZZ\be.16[1].exe") Then
+          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temporary Internet Files\Content.IE5\E9ZFQ3ZZ\be.16[1].exe")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temporary Internet Files\Content.IE5\K7PL9SVL\fb.58[1].exe") Then
-          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\user\Local Settings\Temporary Internet Files\Content.IE5\K7PL9SVL\fb.58[1].exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temporary Internet Files\Content.IE5\K7PL9SVL\fb.58[1].exe") Then
+          Me.ListBox1.Items.Add("Worm (KoobFace) - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temporary Internet Files\Content.IE5\K7PL9SVL\fb.58[1].exe")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\cru629.dat") Then
@@ -1774,8 +1774,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan (DNS Changer) - C:\Program Files\DDnsFilter\DDnsFilter.dll")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Application Data\wiaserva.log") Then
-          Me.ListBox1.Items.Add("Malware - C:\Documents and Settings\user\Application Data\wiaserva.log")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Application Data\wiaserva.log") Then
+          Me.ListBox1.Items.Add("Malware - C:\Documents and Settings\" + Environment.UserName + "\Application Data\wiaserva.log")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\system32\braviax.exe") Then
@@ -1802,8 +1802,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan Agent - C:\WINDOWS\Temp\BN34.tmp")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Local Settings\Temp\BN11.tmp") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Local Settings\Temp\BN11.tmp")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\BN11.tmp") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Local Settings\Temp\BN11.tmp")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\Temp\BN1.tmp") Then
@@ -1824,7 +1824,7 @@ Partial Public Class Form1
 
         ' Category only. The similarly named delself.bat in system32 above is listed with its
         ' path.
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\delself.bat") Then
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\delself.bat") Then
           Me.ListBox1.Items.Add("Malware")
         End If
 
@@ -1840,8 +1840,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Malware - C:\WINDOWS\prxid93ps.dat")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\user\Start Menu\Programs\Startup\ikowin32.exe") Then
-          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\user\Start Menu\Programs\Startup\ikowin32.exe")
+        If My.Computer.FileSystem.FileExists("C:\Documents and Settings\" + Environment.UserName + "\Start Menu\Programs\Startup\ikowin32.exe") Then
+          Me.ListBox1.Items.Add("Trojan Downloader - C:\Documents and Settings\" + Environment.UserName + "\Start Menu\Programs\Startup\ikowin32.exe")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\WINDOWS\010112010146120114.xe") Then
@@ -1885,8 +1885,8 @@ Partial Public Class Form1
           Me.ListBox1.Items.Add("Trojan Downloader - C:\WINDOWS\Tasks\{35DC3473-A719-4d14-B7C1-FD326CA84A0C}.job")
         End If
 
-        If My.Computer.FileSystem.FileExists("C:\Users\user\AppData\Local\Temp\b.exe") Then
-          Me.ListBox1.Items.Add("Trojan Dropper - C:\Users\user\AppData\Local\Temp\b.exe")
+        If My.Computer.FileSystem.FileExists("C:\Users\" + Environment.UserName + "\AppData\Local\Temp\b.exe") Then
+          Me.ListBox1.Items.Add("Trojan Dropper - C:\Users\" + Environment.UserName + "\AppData\Local\Temp\b.exe")
         End If
 
         If My.Computer.FileSystem.FileExists("C:\Program Files\Findbasic\find.dll") Then
@@ -2030,6 +2030,7 @@ Partial Public Class Form1
         ' Minimum..Maximum, and the Catch below would report that like any other error.
         Me.ProgressBar1.Value = 100
       End Using
+      key.Close()
     Catch ex As System.Exception
       ' ex.ToString includes the exception type, message and stack trace.
       MsgBox(ex.ToString, MsgBoxStyle.Critical, "Error!")

@@ -76,11 +76,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub VirusAndSpywareScanListsEachCheckThatFindsItsFileInCheckOrder()
-        Plant("C:\WINDOWS\srpira1250675331.exe", "C:\WINDOWS\system32\winupdate86.exe", "C:\WINDOWS\svcr.exe", "C:\Program Files\PC_Antispyware2010\pthreadVC2.dll")
+        ' A profile path names the account that runs the scan.
+        Dim temp As String = "C:\Users\" & Environment.UserName & "\AppData\Local\Temp\lsass.exe"
+        Plant("C:\WINDOWS\srpira1250675331.exe", "C:\WINDOWS\system32\winupdate86.exe", "C:\WINDOWS\svcr.exe", "C:\Program Files\PC_Antispyware2010\pthreadVC2.dll", temp)
 
         Dim boxes As List(Of String) = Click("Button1")
 
-        Assert.Equal({"Trojan", "Rogue Software (HomeAntiVirus2010)", "Virus", "Spyware - C:\WINDOWS\srpira1250675331.exe", "Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\pthreadVC2.dll"}, Items())
+        Assert.Equal({"Trojan", "Rogue Software (HomeAntiVirus2010)", "Virus", "Trojan Agent - " & temp, "Spyware - C:\WINDOWS\srpira1250675331.exe", "Rogue Software (PC Anti-Spyware 2010 - C:\Program Files\PC_Antispyware2010\pthreadVC2.dll"}, Items())
         Assert.Equal(100, Bar())
         Assert.Single(boxes)
         Assert.DoesNotContain("Error!", boxes(0))
@@ -104,18 +106,20 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub AdwareScanListsFoundCookieAndAppendsOnEveryClick()
-        Dim cookie As String = "C:\Users\user\AppData\Roaming\Microsoft\Windows\Cookies\user@stats.paypal[2].txt"
+    Public Sub AdwareScanListsFoundCookieAndFolderAndAppendsOnEveryClick()
+        ' The cookie sits in the profile of the account that runs the scan, under its name.
+        Dim cookie As String = "C:\Users\" & Environment.UserName & "\AppData\Roaming\Microsoft\Windows\Cookies\" & Environment.UserName & "@stats.paypal[2].txt"
         Plant(cookie)
+        Directory.CreateDirectory("C:\Program Files\MyWebSearch")
 
         Dim boxes As List(Of String) = Click("Button2")
-        Assert.Equal({"Adware - " & cookie}, Items())
+        Assert.Equal({"Adware - " & cookie, "Adware"}, Items())
         Assert.Equal(100, Bar())
         ' The completion box comes before the bar is filled.
         Assert.EndsWith(" @0", Assert.Single(boxes))
 
         Click("Button2")
-        Assert.Equal({"Adware - " & cookie, "Adware - " & cookie}, Items())
+        Assert.Equal({"Adware - " & cookie, "Adware", "Adware - " & cookie, "Adware"}, Items())
     End Sub
 
     <Fact>

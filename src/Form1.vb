@@ -12,43 +12,28 @@ Partial Public Class Form1
     ' ends the scan, and every check after the failing step is skipped.
     Try
 
-      Dim RndTimer As Integer = 1
       Dim rnd As New Random()
-      RndTimer = 2
       ' Random.Next treats its upper bound as exclusive, so the interval falls between 100 and 999
       ' ms, for example 437. It is set before Start so the first tick already uses it. A new
       ' Random per click is seeded from the clock, so two clicks within the same clock tick can
       ' draw the same interval.
       Me.Timer1.Interval = rnd.Next(100, 1000)
 
-      Dim i As Integer
-      i = -2
-      RndTimer = 4
-
       ' Reset before the scan starts. No intermediate value is assigned anywhere in the scan, so
       ' the bar goes from 0 straight to 100.
       Me.ProgressBar1.Value = 0
-      RndTimer = 5
 
       ' Timer1 is a Windows Forms timer, whose Tick events are delivered through the UI message
       ' loop. This handler keeps that thread busy until the scan ends, so no Tick is handled until
       ' the handler returns.
       Me.Timer1.Start()
-      RndTimer = 6
-
-      RndTimer = 7
 
       ' Opened read-only, since the one-argument OpenSubKey overload is used. If the key is
       ' missing, OpenSubKey returns Nothing and the next line throws NullReferenceException. The
       ' Catch then shows the error and none of the file checks below run.
       Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows NT\CurrentVersion\ProfileList")
-      RndTimer = 8
 
       Dim regs() As String = key.GetSubKeyNames()
-
-      Dim valorKey As Integer = 0
-
-      RndTimer = 9
 
       ' Me.Name is the form's Name property, used here as a subkey name under ProfileList. When no
       ' subkey of that name exists, OpenSubKey returns Nothing. A Using block accepts Nothing and
